@@ -1,5 +1,5 @@
 #!/usr/bin/env bash
-# Builds TRoomView and its tests, then runs the tests under Mono (in Xvfb when there is no display).
+# Builds TRoomView, its example and its tests, then runs the tests under Mono (in Xvfb when there is no display).
 set -uo pipefail
 cd "$(dirname "$0")"
 
@@ -11,7 +11,7 @@ if [ -n "$need" ]; then
     apt-get update && DEBIAN_FRONTEND=noninteractive apt-get install -y --no-install-recommends $need || exit 1
 fi
 
-dotnet build tests/TRoomView.Tests.vbproj || exit 1
+dotnet build tests/TRoomView.Tests.vbproj && dotnet build example/TRoomView.Example.vbproj || exit 1
 
 packages=$(dotnet nuget locals global-packages -l | sed 's/^global-packages: //')
 runner="$packages/xunit.runner.console/2.9.3/tools/net472/xunit.console.exe"
