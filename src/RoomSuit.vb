@@ -160,6 +160,17 @@ Public Class RoomSuit
     End Sub
 
     ''' <summary>
+    ''' The mouse entering or leaving the tile shows or hides the hover outline.
+    ''' </summary>
+    Private Sub RoomSuit_MouseEnter(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.MouseEnter
+        RefreshBroad(True)
+    End Sub
+
+    Private Sub RoomSuit_MouseLeave(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.MouseLeave
+        RefreshBroad(False)
+    End Sub
+
+    ''' <summary>
     ''' Nothing is drawn here. The tile shows the bitmap that RefreshSuit stores in BackgroundImage,
     ''' and the designer sets the layout to None, so the bitmap is drawn unscaled at the origin.
     ''' Changing a field has no visible effect until RefreshSuit is called.

@@ -51,6 +51,8 @@ ErrDispose:
 
     Private Sub RoomView_Resize(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Resize
         On Error GoTo ErrDispose
+        ' With auto placement the tiles wrap to the new width; the floor layout stays as it is.
+        If main_ObjPart.m_blnRoomViewAutoSited = True Then RefreshRoomLocalAuto()
         Exit Sub
 ErrDispose:
         Err.Clear()
