@@ -2,6 +2,14 @@ Public Class LayoutTests
     Inherits ViewTest
 
     <Fact>
+    Public Sub TilesLieOneRowPerFloorWithTheConfiguredSizeAndSpacing()
+        Configure(3, width:=120, height:=60)
+        View.RefreshRoomView(Table(RoomColumns, "Room_No=101;RowIndex=1", "Room_No=102;RowIndex=1", "Room_No=201;RowIndex=2"), Nothing, Nothing, Nothing, Nothing)
+        Assert.Equal({New Rectangle(3, 3, 120, 60), New Rectangle(133, 3, 120, 60), New Rectangle(3, 68, 120, 60)},
+                     {Tile("101").Bounds, Tile("102").Bounds, Tile("201").Bounds})
+    End Sub
+
+    <Fact>
     Public Sub ResizeRewrapsTilesWithAutoPlacement()
         View.Dock = DockStyle.None
         View.Width = 800
