@@ -17,6 +17,7 @@ packages=$(dotnet nuget locals global-packages -l | sed 's/^global-packages: //'
 runner="$packages/xunit.runner.console/2.9.3/tools/net472/xunit.console.exe"
 results=tests/bin/results.xml
 rm -f "$results"
+# One test at a time: forms made on several threads at once crash Mono's Windows Forms.
 run=(mono "$runner" tests/bin/Debug/net48/TRoomView.Tests.dll -xml "$results" -parallel none)
 if [ -z "${DISPLAY:-}" ]; then
     xvfb-run -a -s "-screen 0 1280x1024x24" "${run[@]}"

@@ -1,17 +1,15 @@
 Public Class ColourTests
     Inherits ViewTest
 
-    Private Shared ReadOnly Green As Color = Color.FromArgb(-16744448)
-
     <Fact>
     Public Sub StateColoursPaintTheTilesAndTheLegend()
         View.SetRoomStateColor(Table("State_Name State_Color TextColor", "State_Name=空房;State_Color=-16744448;TextColor=-65536"))
         Configure(1)
         View.RefreshRoomView(RoomTable("101"), Nothing, Nothing, Nothing, Nothing)
         View.ShowRoomStateViewTemp(True)
-        Assert.Equal(Green.ToArgb(), Tile("101").BackColor.ToArgb())
+        Assert.Equal(Color.Green.ToArgb(), Tile("101").BackColor.ToArgb())
         Assert.True(HasColour(Tile("101").BackgroundImage, Color.Red))
-        Assert.Equal(Green.ToArgb(), CType(View.Controls("RoomStateTemp").BackgroundImage, Bitmap).GetPixel(15, 10).ToArgb())
+        Assert.Equal(Color.Green.ToArgb(), CType(View.Controls("RoomStateTemp").BackgroundImage, Bitmap).GetPixel(15, 10).ToArgb())
     End Sub
 
     <Fact>
