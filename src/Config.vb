@@ -81,9 +81,9 @@ Public Class Config
             If Not elem Is Nothing Then
                 elem.SetAttribute(Key, value)
             Else
-                ' Otherwise, add the key to app settings along
-                ' with its value
-                elem = doc.CreateElement("add")
+                ' Otherwise, add an endpoint to the client section
+                ' with the key and its value
+                elem = doc.CreateElement("endpoint")
                 elem.SetAttribute(Key, value)
                 node.AppendChild(elem)
             End If

@@ -242,7 +242,7 @@ L0:
 
         MyBrush.Color = Color.Gray
         ' The header strip is overlaid with a secondary state. Precedence is dirty first, then
-        ' booked, then 维修 flag, then 锁 flag, and a flag is ignored when it matches the room's own
+        ' 维修 flag, then 锁 flag, then booked, and a flag is ignored when it matches the room's own
         ' state. When the room is also booked, the strip is split and the right half takes the 预订房
         ' colour.
         If m_strRoomState = "预订房" Or m_strRoomState = "在住房" _
@@ -266,9 +266,6 @@ L0:
                     MyGraphics.FillRectangle(MyBrush, 1, 1, Me.Width - 2, 22)
                 End If
 
-            ElseIf m_blnIsBookFlag = True And m_strRoomState <> "预订房" Then
-                MyBrush.Color = main_ObjPart.GetStateColor("预订房")
-                MyGraphics.FillRectangle(MyBrush, 1, 1, Me.Width - 2, 22)
             ElseIf m_blnIsWeiXiuFlag = True And m_strRoomState <> "维修房" Then
                 If m_blnIsBookFlag = True And m_strRoomState <> "预订房" Then
                     MyBrush.Color = main_ObjPart.GetStateColor("维修房")
@@ -291,6 +288,9 @@ L0:
                     MyBrush.Color = main_ObjPart.GetStateColor("锁房")
                     MyGraphics.FillRectangle(MyBrush, 1, 1, Me.Width - 2, 22)
                 End If
+            ElseIf m_blnIsBookFlag = True And m_strRoomState <> "预订房" Then
+                MyBrush.Color = main_ObjPart.GetStateColor("预订房")
+                MyGraphics.FillRectangle(MyBrush, 1, 1, Me.Width - 2, 22)
             End If
         End If
 
@@ -676,6 +676,7 @@ L0:
         End If
         Me.BackgroundImage = MyBitmap
 
+        MyGraphics.Dispose()
         MyPen.Dispose()
         MyBrush.Dispose()
         FntNo.Dispose()
@@ -756,9 +757,6 @@ L0:
                     MyGraphics.FillRectangle(MyBrush, 1, 1, Me.Width - 2, iTagY)
                 End If
 
-            ElseIf m_blnIsBookFlag = True And m_strRoomState <> "预订房" Then
-                MyBrush.Color = main_ObjPart.GetStateColor("预订房")
-                MyGraphics.FillRectangle(MyBrush, 1, 1, Me.Width - 2, iTagY)
             ElseIf m_blnIsWeiXiuFlag = True And m_strRoomState <> "维修房" Then
                 If m_blnIsBookFlag = True And m_strRoomState <> "预订房" Then
                     MyBrush.Color = main_ObjPart.GetStateColor("维修房")
@@ -781,6 +779,9 @@ L0:
                     MyBrush.Color = main_ObjPart.GetStateColor("锁房")
                     MyGraphics.FillRectangle(MyBrush, 1, 1, Me.Width - 2, iTagY)
                 End If
+            ElseIf m_blnIsBookFlag = True And m_strRoomState <> "预订房" Then
+                MyBrush.Color = main_ObjPart.GetStateColor("预订房")
+                MyGraphics.FillRectangle(MyBrush, 1, 1, Me.Width - 2, iTagY)
             End If
         End If
 
@@ -1123,6 +1124,7 @@ L0:
         End If
         Me.BackgroundImage = MyBitmap
 
+        MyGraphics.Dispose()
         MyPen.Dispose()
         MyBrush.Dispose()
         FntNo.Dispose()
@@ -1165,6 +1167,7 @@ L0:
             MyPen.Color = Me.BackColor
             MyGraphics.DrawRectangle(MyPen, 1, 1, Me.Width - 4, Me.Height - 4)
         End If
+        MyGraphics.Dispose()
         MyPen.Dispose()
         MyPen = Nothing
     End Sub

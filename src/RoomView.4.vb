@@ -546,7 +546,7 @@ Partial Public Class RoomView
                                 ' table order. Order_No rows that sit before that row in the table
                                 ' are never read.
                                 For intRows = intRowCount - 1 To 0 Step -1
-                                    If p_pds.Tables(0).Rows(intRows).Item("Order_No") = strOrderNo Then
+                                    If IsDBNull(p_pds.Tables(0).Rows(intRows).Item("Order_No")) = False AndAlso p_pds.Tables(0).Rows(intRows).Item("Order_No") = strOrderNo Then
                                         If IsDBNull(p_pds.Tables(0).Rows(intRows).Item("PayForValB")) = False Then
                                             oRoomSuit.m_fltPayForSumB = p_pds.Tables(0).Rows(intRows).Item("PayForValB") '线下已结帐目标
                                         End If
@@ -557,7 +557,7 @@ Partial Public Class RoomView
                                             oRoomSuit.m_fltCreditSumB = p_pds.Tables(0).Rows(intRows).Item("CreditValB") '线下已结信用卡
                                         End If
                                     End If
-                                    If p_pds.Tables(0).Rows(intRows).Item("BListNo") = lngListNo Then
+                                    If IsDBNull(p_pds.Tables(0).Rows(intRows).Item("BListNo")) = False AndAlso p_pds.Tables(0).Rows(intRows).Item("BListNo") = lngListNo Then
                                         If IsDBNull(p_pds.Tables(0).Rows(intRows).Item("SumPayFor")) = False Then
                                             oRoomSuit.m_fltPayForSum = p_pds.Tables(0).Rows(intRows).Item("SumPayFor") '已结帐目标
                                         End If
@@ -731,10 +731,12 @@ Partial Public Class RoomView
         Else
             RefreshRoomLocal() '更新受控制数据
         End If
+        RefreshRoomView = True
         Exit Function
 
-' Any error lands here and is cleared, so the caller gets no exception. The layout call is
-' skipped, and tiles after the failing row keep what the previous refresh left on them.
+' Any error lands here and is cleared, so the caller gets False rather than an exception. The
+' layout call is skipped, and tiles after the failing row keep what the previous refresh left on
+' them.
 errH:
         VB.Err.Clear()
     End Function

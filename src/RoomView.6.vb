@@ -79,7 +79,8 @@ Partial Public Class RoomView
                     LabelX4.Tag = ""
 
                     ' The widths apply to the compact layout. Heights are 90 for compact, 172 for
-                    ' full guest details, and 234 once the companion line is added below.
+                    ' full guest details, and 234 for in-house and hourly rooms, which add the
+                    ' companion line below.
                     LabelS4.Width = 300
                     LabelS6.Width = 300
                     LabelS8.Width = 300
@@ -156,7 +157,7 @@ Partial Public Class RoomView
                 LabelX2.Tag = "1"
                 LabelX3.Tag = "1"
                 LabelX4.Tag = "1"
-                ToolPanel.Height = 172
+                ToolPanel.Height = 234
 
             Case "维修房"
                 LabelS3.Tag = ""
@@ -224,7 +225,7 @@ Partial Public Class RoomView
                 LabelX2.Tag = "1"
                 LabelX3.Tag = "1"
                 LabelX4.Tag = "1"
-                ToolPanel.Height = 172
+                ToolPanel.Height = 234
 
             Case "锁房"
                 LabelS3.Tag = "1"    '显示房价
@@ -361,8 +362,7 @@ Partial Public Class RoomView
             End If
             ' Place the panel below the tile, overlapping it by 1 pixel, when there is room;
             ' otherwise pin it 2 pixels above the control's bottom. The test uses the height from
-            ' the state branch. The growth to 234 happens later, so moving that step earlier would
-            ' change placement.
+            ' the state branch, which already holds the companion line's 234.
             If ViewPanel.Top + sender.TOP + ToolPanel.Height + sender.Height < Me.Height Then
                 ToolPanel.Top = ViewPanel.Top + sender.top + sender.height - 1
             Else
@@ -379,8 +379,8 @@ Partial Public Class RoomView
             ' Only hourly and in-house rooms list companions; reserved rooms do not.
             v_colorLinkRoom = GetAllLinkRoomNos(sender.m_strOrderNo)
 
-            ' With no linked rooms, LabelS15 keeps its previous text, while the panel still grows
-            ' to 234.
+            ' With no linked rooms, LabelS15 keeps the blank text that RefreshDisplayItem left on
+            ' it, so no companion line is drawn.
             If v_colorLinkRoom.Length > 0 Then
                 LabelS15.Text = "同行：" & v_colorLinkRoom
             End If

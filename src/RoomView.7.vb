@@ -68,6 +68,7 @@ Partial Public Class RoomView
 
         ToolPanel.BackgroundImage = lg_bmp
 
+        g.Dispose()
         lg_br_Black.Dispose()
         lg_br_Blue.Dispose()
 
@@ -683,6 +684,7 @@ err_:
         RoomStateTemp.BackgroundImage.Dispose()
         RoomStateTemp.BackgroundImage = lg_bmpTemp
 
+        g.Dispose()
         lg_SolidBrush.Dispose()
         lg_Pen.Dispose()
         l_Font.Dispose()

@@ -219,6 +219,7 @@ errProc:
                 Next
             End If
         End If
+        SetRoomViewStateColor = True
         Exit Function
 ' If an error occurs partway through the loop, the colours loaded so far are kept and the
 ' remaining states stay at their defaults.

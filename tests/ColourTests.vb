@@ -3,7 +3,7 @@ Public Class ColourTests
 
     <Fact>
     Public Sub StateColoursPaintTheTilesAndTheLegend()
-        View.SetRoomStateColor(Table("State_Name State_Color TextColor", "State_Name=空房;State_Color=-16744448;TextColor=-65536"))
+        Assert.True(View.SetRoomStateColor(Table("State_Name State_Color TextColor", "State_Name=空房;State_Color=-16744448;TextColor=-65536")))
         Configure(1)
         View.RefreshRoomView(RoomTable("101"), Nothing, Nothing, Nothing, Nothing)
         View.ShowRoomStateViewTemp(True)

@@ -26,6 +26,9 @@ Public Class ConfigTests
         Assert.True(SetConfigValue(File, "address", "net.tcp://localhost:8002/", True))
         Assert.Equal("net.tcp://localhost:8002/", GetConfigValue(File, "address", True))
         Assert.Equal("", GetConfigValue(File, "binding", True))
+        IO.File.WriteAllText(File, "<configuration><client /></configuration>")
+        Assert.True(SetConfigValue(File, "address", "net.tcp://localhost:8003/", True))
+        Assert.Equal("net.tcp://localhost:8003/", GetConfigValue(File, "address", True))
     End Sub
 
     <Fact>

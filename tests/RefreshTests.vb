@@ -58,7 +58,7 @@ Public Class RefreshTests
         Configure(1)
         View.RefreshRoomView(RoomTable("101:2"), Table(StayColumns, "Room_No=101;Room_BillState=2;Order_No=A1;ListNo=1001"),
                              Table(PayColumns, "Order_No=B9;BListNo=1001;SumPayFor=500;SumValue=650;SumCreditVal=300",
-                                   "Order_No=A1;BListNo=7;PayForValB=2000;ScoreValB=800;CreditValB=100"), Nothing, Nothing)
+                                   "Order_No=A1;BListNo=7;PayForValB=2000;ScoreValB=800;CreditValB=100", "SumPayFor=1"), Nothing, Nothing)
         Dim suit = Tile("101")
         Assert.Equal({500.0, 650, 300}, {suit.m_fltPayForSum, suit.m_fltScoreSum, suit.m_fltCreditSum})
         Assert.Equal({2000.0, 800, 100}, {suit.m_fltPayForSumB, suit.m_fltScoreSumB, suit.m_fltCreditSumB})
