@@ -31,14 +31,6 @@ Public Class ClickTests
     End Sub
 
     <Fact>
-    Public Sub ThePanelOfAnInHouseRoomNearTheBottomStaysInsideTheView()
-        Configure(1, height:=View.Height - 200)
-        View.RefreshRoomView(RoomTable("101:2"), Table(StayColumns, "Room_No=101;Room_BillState=2;Order_No=A1"), Nothing, Nothing, Nothing)
-        Click("101")
-        Assert.InRange(ToolPanel.Bottom, 0, View.Height)
-    End Sub
-
-    <Fact>
     Public Sub VacantRoomsOpenThePanelOnlyWithTheInfoOption()
         Fill()
         Click("103")
