@@ -163,11 +163,11 @@ Public Class RoomSuit
     ''' The mouse entering or leaving the tile shows or hides the hover outline.
     ''' </summary>
     Private Sub RoomSuit_MouseEnter(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.MouseEnter
-        RefreshBroad(True)
+        RefreshBorder(True)
     End Sub
 
     Private Sub RoomSuit_MouseLeave(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.MouseLeave
-        RefreshBroad(False)
+        RefreshBorder(False)
     End Sub
 
     ''' <summary>
@@ -206,8 +206,8 @@ L0:
         Dim blnIsShowRoomView As Boolean = False
 
         Dim iWidth As Integer, fltY As Single
-        Dim iXDate, fltTagY As Single
-        Dim srtString, tmpRoomText As String
+        Dim fltTagY As Single
+        Dim strText, tmpRoomText As String
         Dim txColor As Color = Color.Black
         Dim MyBitmap As New Bitmap(Me.Width, Me.Height)
 
@@ -361,49 +361,49 @@ L0:
                 MyBrush.Color = txColor
             End If
             MyBrush.Color = txColor
-            iXDate = 12
+            fltTagY = 12
             If main_ObjPart.m_blnShowRoomType Then
-                srtString = Trim(m_strRoomCode)
+                strText = Trim(m_strRoomCode)
             Else
-                srtString = ""
+                strText = ""
             End If
             If main_ObjPart.m_blnShowRoomName Then
-                If srtString.Length > 0 Then
-                    srtString = srtString & " " & Trim(m_strRoomName)
+                If strText.Length > 0 Then
+                    strText = strText & " " & Trim(m_strRoomName)
                 Else
-                    srtString = Trim(m_strRoomName)
+                    strText = Trim(m_strRoomName)
                 End If
             End If
-            If srtString.Length > 0 Then
-                iXDate = iXDate + 15
-                MyGraphics.DrawString(srtString, FntOtherRoomInfo, MyBrush, 4, iXDate)
+            If strText.Length > 0 Then
+                fltTagY = fltTagY + 15
+                MyGraphics.DrawString(strText, FntOtherRoomInfo, MyBrush, 4, fltTagY)
             End If
 
             If main_ObjPart.m_blnShowRoomState Then
-                srtString = Trim(m_strRoomState)
+                strText = Trim(m_strRoomState)
                 If main_ObjPart.m_blnShowRoomPrice Then
-                    srtString = srtString & " " & Trim(m_fltRoomPrice.ToString) & "/晚"
+                    strText = strText & " " & Trim(m_fltRoomPrice.ToString) & "/晚"
                 End If
 
-                If srtString.Length > 0 Then
-                    iXDate = iXDate + 15
-                    MyGraphics.DrawString(srtString, FntOtherRoomInfo, MyBrush, 4, iXDate)
+                If strText.Length > 0 Then
+                    fltTagY = fltTagY + 15
+                    MyGraphics.DrawString(strText, FntOtherRoomInfo, MyBrush, 4, fltTagY)
                 End If
             ElseIf main_ObjPart.m_blnShowRoomPrice Then
-                srtString = Trim(m_fltRoomPrice.ToString) & "/晚"
-                iXDate = iXDate + 15
-                MyGraphics.DrawString(srtString, FntOtherRoomInfo, MyBrush, 4, iXDate)
+                strText = Trim(m_fltRoomPrice.ToString) & "/晚"
+                fltTagY = fltTagY + 15
+                MyGraphics.DrawString(strText, FntOtherRoomInfo, MyBrush, 4, fltTagY)
             End If
 
             ' And binds tighter than Or, so this reads as 退客房, or 空房 while dirty. A 退客房 tile
             ' always gets the dot and time, whatever the dirty flag says.
             If m_strRoomState = "退客房" Or m_strRoomState = "空房" And m_blnIsDirtyFlag = True Then
-                Dim fltWidth As Integer
+                Dim intRadius As Integer
                 If m_blnIsNoCheckOk = True Then
-                    fltWidth = 4
+                    intRadius = 4
                     ' This draws an 8x8 dot centred at (7, Height-9). The time text below then
                     ' moves to x 14 so that it clears the dot.
-                    Dim MyRectangle As New Rectangle(7 - fltWidth, Me.Height - 9 - fltWidth, fltWidth * 2, fltWidth * 2)
+                    Dim MyRectangle As New Rectangle(7 - intRadius, Me.Height - 9 - intRadius, intRadius * 2, intRadius * 2)
                     Dim mypencol As New Pen(MyBrush.Color)
                     MyGraphics.DrawEllipse(mypencol, MyRectangle)
                     MyGraphics.FillEllipse(MyBrush, MyRectangle)
@@ -412,17 +412,17 @@ L0:
                 End If
 
                 If m_datSetDirtyTime.Year <> 1900 Then
-                    srtString = m_datSetDirtyTime.ToString("MM-dd HH:mm")
+                    strText = m_datSetDirtyTime.ToString("MM-dd HH:mm")
                     ' Formatting with "-" and then replacing gives a literal "/". A "/" written in
                     ' the format string would be replaced by the current culture's date separator
                     ' instead.
-                    srtString = Replace(srtString, "-", "/")
-                    If srtString.Length > 0 Then
-                        iXDate = iXDate + 13
+                    strText = Replace(strText, "-", "/")
+                    If strText.Length > 0 Then
+                        fltTagY = fltTagY + 13
                         If m_blnIsNoCheckOk = True Then
-                            MyGraphics.DrawString(srtString, FntOtherRoomInfo, MyBrush, 14, iXDate)
+                            MyGraphics.DrawString(strText, FntOtherRoomInfo, MyBrush, 14, fltTagY)
                         Else
-                            MyGraphics.DrawString(srtString, FntOtherRoomInfo, MyBrush, 4, iXDate)
+                            MyGraphics.DrawString(strText, FntOtherRoomInfo, MyBrush, 4, fltTagY)
                         End If
                     End If
                 End If
@@ -454,41 +454,41 @@ L0:
                 ' 在住房 and 钟点房 when at least one of the B sums is nonzero.
                 fltLeaveVal = Math.Round(m_fltPayForSumB + m_fltCreditSumB - m_fltScoreSumB, 2)
 
-                srtString = Trim(fltLeaveVal.ToString)
-                MyGraphics.DrawString("￥" & srtString, FntOtherRoomInfo, MyBrush, 4, 70)
+                strText = Trim(fltLeaveVal.ToString)
+                MyGraphics.DrawString("￥" & strText, FntOtherRoomInfo, MyBrush, 4, 70)
             End If
 
             If main_ObjPart.m_blnShowRoomManCount Then
-                srtString = Trim(m_intManCount.ToString)
-                MyGraphics.DrawString(srtString, FntOtherRoomInfo, MyBrush, 10, 50)
+                strText = Trim(m_intManCount.ToString)
+                MyGraphics.DrawString(strText, FntOtherRoomInfo, MyBrush, 10, 50)
             End If
 
-            iXDate = 12
+            fltTagY = 12
 
             ' The name row always advances y, even when the name is blank or hidden by the secrecy
             ' mask. This keeps the type row and price row at fixed positions.
             If main_ObjPart.m_blnShowCustomName Then
                 If m_blnSecrecyFlag = True Then
-                    srtString = "**保密**"
+                    strText = "**保密**"
                 Else
-                    srtString = Trim(m_strCustomName)
+                    strText = Trim(m_strCustomName)
                 End If
-                iXDate = iXDate + 13
-                If srtString.Length > 0 Then
-                    MyGraphics.DrawString(srtString, FntOtherRoomInfo, MyBrush, 30, iXDate)
+                fltTagY = fltTagY + 13
+                If strText.Length > 0 Then
+                    MyGraphics.DrawString(strText, FntOtherRoomInfo, MyBrush, 30, fltTagY)
                 End If
             End If
             ' The order's guest name replaces the custom type when the room-view flag is set. This
             ' row advances y only when it has text.
             If main_ObjPart.m_blnShowCustomType Then
                 If m_blnRoomViewFlag = True Then
-                    srtString = Trim(m_strOrderCustomName)
+                    strText = Trim(m_strOrderCustomName)
                 Else
-                    srtString = Trim(m_strCustomType)
+                    strText = Trim(m_strCustomType)
                 End If
-                If srtString.Length > 0 Then
-                    iXDate = iXDate + 14
-                    MyGraphics.DrawString(srtString, FntOtherRoomInfo, MyBrush, 30, iXDate)
+                If strText.Length > 0 Then
+                    fltTagY = fltTagY + 14
+                    MyGraphics.DrawString(strText, FntOtherRoomInfo, MyBrush, 30, fltTagY)
                 End If
             End If
             ' When "免" is drawn in the top-right corner, the icons shift left by fltY (14 here, 18
@@ -528,12 +528,12 @@ L0:
             ' "/晚". Free rooms never show a price.
             If main_ObjPart.m_blnShowRoomPrice AndAlso m_blnIsFreeRoom = False Then
                 If m_strRoomState = "钟点房" Then
-                    srtString = Trim(m_fltRoomPrice.ToString) & "/钟"
+                    strText = Trim(m_fltRoomPrice.ToString) & "/钟"
                 Else
-                    srtString = Trim(m_fltRoomPrice.ToString) & "/晚"
+                    strText = Trim(m_fltRoomPrice.ToString) & "/晚"
                 End If
-                iXDate = iXDate + 13
-                MyGraphics.DrawString(srtString, FntOtherRoomInfo, MyBrush, 56, iXDate)
+                fltTagY = fltTagY + 13
+                MyGraphics.DrawString(strText, FntOtherRoomInfo, MyBrush, 56, fltTagY)
             End If
             If m_blnIsShowCuiKuan AndAlso m_strRoomState <> "预订房" Then
                 MyGraphics.DrawImage(My.Resources.Resource1.I催款标识, Me.Width - 13, Me.Height - 13, 13, 13)
@@ -553,13 +553,13 @@ L0:
             MyBrush.Color = txColor
             MyGraphics.DrawImage(My.Resources.Resource1.I自用房, 4, 25, 22, 28)
 
-            iXDate = 12
+            fltTagY = 12
             If main_ObjPart.m_blnShowCustomName Then
-                srtString = Trim(m_strCustomName)
-                If srtString.Length > 0 Then
+                strText = Trim(m_strCustomName)
+                If strText.Length > 0 Then
 
-                    iXDate = iXDate + 15 + 3
-                    MyGraphics.DrawString(srtString, FntOtherRoomInfo, MyBrush, 30, iXDate)
+                    fltTagY = fltTagY + 15 + 3
+                    MyGraphics.DrawString(strText, FntOtherRoomInfo, MyBrush, 30, fltTagY)
                 End If
             End If
 
@@ -568,12 +568,12 @@ L0:
             MyBrush.Color = txColor
             MyGraphics.DrawImage(My.Resources.Resource1.I锁房, 4, 26, 24, 24)
 
-            iXDate = 12
+            fltTagY = 12
             If main_ObjPart.m_blnShowCustomName Then
-                srtString = Trim(m_strCustomName)
-                If srtString.Length > 0 Then
-                    iXDate = iXDate + 15
-                    MyGraphics.DrawString(srtString, FntOtherRoomInfo, MyBrush, 30, iXDate)
+                strText = Trim(m_strCustomName)
+                If strText.Length > 0 Then
+                    fltTagY = fltTagY + 15
+                    MyGraphics.DrawString(strText, FntOtherRoomInfo, MyBrush, 30, fltTagY)
                 End If
             End If
         End If
@@ -708,8 +708,8 @@ L0:
 
         Dim iWidth As Integer, fltY As Single
         Dim iTagY As Integer
-        Dim iXDate, fltTagY As Single
-        Dim srtString, tmpRoomText As String
+        Dim fltTagY As Single
+        Dim strText, tmpRoomText As String
         Dim txColor As Color = Color.Black
         Dim MyBitmap As New Bitmap(Me.Width, Me.Height)
 
@@ -842,43 +842,43 @@ L0:
             MyBrush.Color = txColor
             fltTagY = 14
             If main_ObjPart.m_blnShowRoomType Then
-                srtString = Trim(m_strRoomCode)
+                strText = Trim(m_strRoomCode)
             Else
-                srtString = ""
+                strText = ""
             End If
             If main_ObjPart.m_blnShowRoomName Then
-                If srtString.Length > 0 Then
-                    srtString = srtString & " " & Trim(m_strRoomName)
+                If strText.Length > 0 Then
+                    strText = strText & " " & Trim(m_strRoomName)
                 Else
-                    srtString = Trim(m_strRoomName)
+                    strText = Trim(m_strRoomName)
                 End If
             End If
-            If srtString.Length > 0 Then
+            If strText.Length > 0 Then
                 fltTagY = fltTagY + 18
-                MyGraphics.DrawString(srtString, FntOtherRoomInfo, MyBrush, 4, fltTagY)
+                MyGraphics.DrawString(strText, FntOtherRoomInfo, MyBrush, 4, fltTagY)
             End If
 
             If main_ObjPart.m_blnShowRoomState Then
-                srtString = Trim(m_strRoomState)
+                strText = Trim(m_strRoomState)
                 If main_ObjPart.m_blnShowRoomPrice Then
-                    srtString = srtString & " " & Trim(m_fltRoomPrice.ToString) & "/晚"
+                    strText = strText & " " & Trim(m_fltRoomPrice.ToString) & "/晚"
                 End If
 
-                If srtString.Length > 0 Then
+                If strText.Length > 0 Then
                     fltTagY = fltTagY + 18
-                    MyGraphics.DrawString(srtString, FntOtherRoomInfo, MyBrush, 4, fltTagY)
+                    MyGraphics.DrawString(strText, FntOtherRoomInfo, MyBrush, 4, fltTagY)
                 End If
             ElseIf main_ObjPart.m_blnShowRoomPrice Then
-                srtString = Trim(m_fltRoomPrice.ToString) & "/晚"
+                strText = Trim(m_fltRoomPrice.ToString) & "/晚"
                 fltTagY = fltTagY + 18
-                MyGraphics.DrawString(srtString, FntOtherRoomInfo, MyBrush, 4, fltTagY)
+                MyGraphics.DrawString(strText, FntOtherRoomInfo, MyBrush, 4, fltTagY)
             End If
 
             If m_strRoomState = "退客房" Or m_strRoomState = "空房" And m_blnIsDirtyFlag = True Then
-                Dim fltWidth As Integer
+                Dim intRadius As Integer
                 If m_blnIsNoCheckOk = True Then
-                    fltWidth = 4
-                    Dim MyRectangle As New Rectangle(7 - fltWidth, Me.Height - 9 - fltWidth, fltWidth * 2, fltWidth * 2)
+                    intRadius = 4
+                    Dim MyRectangle As New Rectangle(7 - intRadius, Me.Height - 9 - intRadius, intRadius * 2, intRadius * 2)
                     Dim mypencol As New Pen(MyBrush.Color)
                     MyGraphics.DrawEllipse(mypencol, MyRectangle)
                     MyGraphics.FillEllipse(MyBrush, MyRectangle)
@@ -887,16 +887,16 @@ L0:
                 End If
 
                 If m_datSetDirtyTime.Year <> 1900 Then
-                    srtString = m_datSetDirtyTime.ToString("MM-dd HH:mm")
-                    srtString = Replace(srtString, "-", "/")
-                    If srtString.Length > 0 Then
+                    strText = m_datSetDirtyTime.ToString("MM-dd HH:mm")
+                    strText = Replace(strText, "-", "/")
+                    If strText.Length > 0 Then
                         fltTagY = fltTagY + 17
                         If m_blnIsNoCheckOk = True Then
                             ' In this layout both branches draw the time at x 4, so the dot and
                             ' the time share that column.
-                            MyGraphics.DrawString(srtString, FntOtherRoomInfo, MyBrush, 4, fltTagY)
+                            MyGraphics.DrawString(strText, FntOtherRoomInfo, MyBrush, 4, fltTagY)
                         Else
-                            MyGraphics.DrawString(srtString, FntOtherRoomInfo, MyBrush, 4, fltTagY)
+                            MyGraphics.DrawString(strText, FntOtherRoomInfo, MyBrush, 4, fltTagY)
                         End If
                     End If
                 End If
@@ -925,14 +925,14 @@ L0:
                 Dim fltLeaveVal As Double
                 fltLeaveVal = Math.Round(m_fltPayForSumB + m_fltCreditSumB - m_fltScoreSumB, 2)
 
-                srtString = Trim(fltLeaveVal.ToString)
-                MyGraphics.DrawString("￥" & srtString, FntOtherRoomInfo, MyBrush, 4, 80)
+                strText = Trim(fltLeaveVal.ToString)
+                MyGraphics.DrawString("￥" & strText, FntOtherRoomInfo, MyBrush, 4, 80)
             End If
 
 
             If main_ObjPart.m_blnShowRoomManCount Then
-                srtString = Trim(m_intManCount.ToString)
-                MyGraphics.DrawString(srtString, FntOtherRoomInfo, MyBrush, 8, 52)
+                strText = Trim(m_intManCount.ToString)
+                MyGraphics.DrawString(strText, FntOtherRoomInfo, MyBrush, 8, 52)
             End If
 
             fltTagY = 14
@@ -940,25 +940,25 @@ L0:
 
             If main_ObjPart.m_blnShowCustomName Then
                 If m_blnSecrecyFlag = True Then
-                    srtString = "**保密**"
+                    strText = "**保密**"
                 Else
-                    srtString = Trim(m_strCustomName)
+                    strText = Trim(m_strCustomName)
                 End If
                 fltTagY = fltTagY + 17
-                If srtString.Length > 0 Then
-                    MyGraphics.DrawString(srtString, FntOtherRoomInfo, MyBrush, 30, fltTagY)
+                If strText.Length > 0 Then
+                    MyGraphics.DrawString(strText, FntOtherRoomInfo, MyBrush, 30, fltTagY)
                 End If
             End If
 
             If main_ObjPart.m_blnShowCustomType Then
                 If m_blnRoomViewFlag = True Then
-                    srtString = Trim(m_strOrderCustomName)
+                    strText = Trim(m_strOrderCustomName)
                 Else
-                    srtString = Trim(m_strCustomType)
+                    strText = Trim(m_strCustomType)
                 End If
-                If srtString.Length > 0 Then
+                If strText.Length > 0 Then
                     fltTagY = fltTagY + 18
-                    MyGraphics.DrawString(srtString, FntOtherRoomInfo, MyBrush, 30, fltTagY)
+                    MyGraphics.DrawString(strText, FntOtherRoomInfo, MyBrush, 30, fltTagY)
                 End If
             End If
             If m_blnIsFreeRoom Then
@@ -992,12 +992,12 @@ L0:
 
             If main_ObjPart.m_blnShowRoomPrice AndAlso m_blnIsFreeRoom = False Then
                 If m_strRoomState = "钟点房" Then
-                    srtString = Trim(m_fltRoomPrice.ToString) & "/钟"
+                    strText = Trim(m_fltRoomPrice.ToString) & "/钟"
                 Else
-                    srtString = Trim(m_fltRoomPrice.ToString) & "/晚"
+                    strText = Trim(m_fltRoomPrice.ToString) & "/晚"
                 End If
                 fltTagY = fltTagY + 17
-                MyGraphics.DrawString(srtString, FntOtherRoomInfo, MyBrush, 56, fltTagY)
+                MyGraphics.DrawString(strText, FntOtherRoomInfo, MyBrush, 56, fltTagY)
             End If
             If m_blnIsShowCuiKuan AndAlso m_strRoomState <> "预订房" Then
                 MyGraphics.DrawImage(My.Resources.Resource1.I催款标识, Me.Width - 13, Me.Height - 13, 13, 13)
@@ -1019,11 +1019,11 @@ L0:
 
             fltTagY = 14
             If main_ObjPart.m_blnShowCustomName Then
-                srtString = Trim(m_strCustomName)
-                If srtString.Length > 0 Then
+                strText = Trim(m_strCustomName)
+                If strText.Length > 0 Then
 
                     fltTagY = fltTagY + 18 + 2
-                    MyGraphics.DrawString(srtString, FntOtherRoomInfo, MyBrush, 30, fltTagY)
+                    MyGraphics.DrawString(strText, FntOtherRoomInfo, MyBrush, 30, fltTagY)
                 End If
             End If
 
@@ -1034,10 +1034,10 @@ L0:
 
             fltTagY = 14
             If main_ObjPart.m_blnShowCustomName Then
-                srtString = Trim(m_strCustomName)
-                If srtString.Length > 0 Then
+                strText = Trim(m_strCustomName)
+                If strText.Length > 0 Then
                     fltTagY = fltTagY + 18
-                    MyGraphics.DrawString(srtString, FntOtherRoomInfo, MyBrush, 30, fltTagY)
+                    MyGraphics.DrawString(strText, FntOtherRoomInfo, MyBrush, 30, fltTagY)
                 End If
             End If
         End If
@@ -1150,7 +1150,7 @@ L0:
     ''' focused so the red frame is not painted over. Mouse-out redraws the outline in BackColor to
     ''' hide it.
     ''' </summary>
-    Private Sub RefreshBroad(ByVal p_blnMouseIn As Boolean)
+    Private Sub RefreshBorder(ByVal p_blnMouseIn As Boolean)
         If m_blnIsFocused = True Then Exit Sub
         Dim MyGraphics As Graphics = Me.CreateGraphics
         Dim MyPen As New Pen(Color.DarkSlateGray)

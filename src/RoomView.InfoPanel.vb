@@ -44,7 +44,7 @@ Partial Public Class RoomView
         Dim v_strMsg As String
         Dim v_IsWork As Boolean
         Dim v_dateTime As Date
-        Dim v_colorLinkRoom As String
+        Dim v_strLinkRooms As String
 
         ' sender is late-bound, so every sender member below is resolved only at run time.
         v_strMsg = Trim(sender.m_strRoomState)
@@ -333,7 +333,7 @@ Partial Public Class RoomView
 
                     ' A guest message hides the reminder text. The reminder shows only when the
                     ' message is empty.
-                    If sender.m_strcustommsg.length > 0 Then
+                    If sender.m_strCustomMsg.Length > 0 Then
                         LabelS12.Text = "留言：" & sender.m_strCustomMsg
                     Else
                         LabelS12.Text = "提醒：" & sender.m_strTiXingText
@@ -355,16 +355,16 @@ Partial Public Class RoomView
             ' Otherwise align its right edge with the tile's right edge. Example: tile left 700,
             ' tile width 80, panel width 320, control width 900. Then 700+320+20 ≥ 900, so Left =
             ' 700-320+80 = 460.
-            If ViewPanel.Left + sender.left + ToolPanel.Width + 20 < Me.Width Then
-                ToolPanel.Left = ViewPanel.Left + sender.left
+            If ViewPanel.Left + sender.Left + ToolPanel.Width + 20 < Me.Width Then
+                ToolPanel.Left = ViewPanel.Left + sender.Left
             Else
-                ToolPanel.Left = ViewPanel.Left + sender.left - ToolPanel.Width + sender.width
+                ToolPanel.Left = ViewPanel.Left + sender.Left - ToolPanel.Width + sender.Width
             End If
             ' Place the panel below the tile, overlapping it by 1 pixel, when there is room;
             ' otherwise pin it 2 pixels above the control's bottom. The test uses the height from
             ' the state branch, which already holds the companion line's 234.
-            If ViewPanel.Top + sender.TOP + ToolPanel.Height + sender.Height < Me.Height Then
-                ToolPanel.Top = ViewPanel.Top + sender.top + sender.height - 1
+            If ViewPanel.Top + sender.Top + ToolPanel.Height + sender.Height < Me.Height Then
+                ToolPanel.Top = ViewPanel.Top + sender.Top + sender.Height - 1
             Else
                 ToolPanel.Top = Me.Height - ToolPanel.Height - 2
             End If
@@ -377,12 +377,12 @@ Partial Public Class RoomView
         '处理ToolPanel同行信息
         If v_strMsg = "钟点房" Or v_strMsg = "在住房" Then
             ' Only hourly and in-house rooms list companions; reserved rooms do not.
-            v_colorLinkRoom = GetAllLinkRoomNos(sender.m_strOrderNo)
+            v_strLinkRooms = GetAllLinkRoomNos(sender.m_strOrderNo)
 
             ' With no linked rooms, LabelS15 keeps the blank text that RefreshDisplayItem left on
             ' it, so no companion line is drawn.
-            If v_colorLinkRoom.Length > 0 Then
-                LabelS15.Text = "同行：" & v_colorLinkRoom
+            If v_strLinkRooms.Length > 0 Then
+                LabelS15.Text = "同行：" & v_strLinkRooms
             End If
             ToolPanel.Height = 234
         End If
@@ -392,16 +392,16 @@ Partial Public Class RoomView
             If v_strMsg = "在住房" Or v_strMsg = "钟点房" Or v_strMsg = "预订房" Then
                 ' True means rooms of a booking are currently highlighted, so a later click on
                 ' another state knows to clear them.
-                m_blnLaseClickIsRef = True
+                m_blnLastClickIsRef = True
 
                 DisplayAllRoomFlag(sender.m_strOrderNo)
             Else
                 ' The clear with "" runs once, after a highlighting click, not on every click on a
                 ' plain room.
-                If m_blnLaseClickIsRef Then
+                If m_blnLastClickIsRef Then
                     DisplayAllRoomFlag("")
                 End If
-                m_blnLaseClickIsRef = False
+                m_blnLastClickIsRef = False
             End If
 
         End If

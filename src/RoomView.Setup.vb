@@ -5,10 +5,10 @@ Partial Public Class RoomView
 
     Public Property MyPopupMenu() As ContextMenuStrip
         Get
-            MyPopupMenu = propertyValue
+            MyPopupMenu = m_mnuPopupMenu
         End Get
         Set(ByVal value As ContextMenuStrip)
-            propertyValue = value
+            m_mnuPopupMenu = value
         End Set
     End Property
 
@@ -19,9 +19,9 @@ Partial Public Class RoomView
 
         ' The timer is stopped before the list is released.
         Timer1.Enabled = False
-        m_strRoomList.Items.Clear()
-        m_strRoomList.Dispose()
-        m_strRoomList = Nothing
+        m_lvwRoomList.Items.Clear()
+        m_lvwRoomList.Dispose()
+        m_lvwRoomList = Nothing
         Exit Sub
 
 ErrDispose:
@@ -50,11 +50,11 @@ ErrDispose:
     End Sub
 
     Private Sub RoomView_Resize(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Resize
-        On Error GoTo ErrDispose
+        On Error GoTo ErrResize
         ' With auto placement the tiles wrap to the new width; the floor layout stays as it is.
         If main_ObjPart.m_blnRoomViewAutoSited = True Then RefreshRoomLocalAuto()
         Exit Sub
-ErrDispose:
+ErrResize:
         Err.Clear()
     End Sub
 

@@ -21,7 +21,7 @@ Partial Public Class RoomView
         Dim intRow As Integer
 
         Dim l_Label As Label
-        Dim m_strToolType As String
+        Dim l_strText As String
 
         intCount = ToolPanel.Controls.Count
         If intCount > 0 Then
@@ -32,8 +32,8 @@ Partial Public Class RoomView
                 ' Only labels tagged "1" are drawn into the bitmap. Every child of ToolPanel must
                 ' be a Label, or the loop stops in the error handler.
                 If l_Label.Tag = "1" Then
-                    m_strToolType = l_Label.Text
-                    If m_strToolType.Length > 0 Then
+                    l_strText = l_Label.Text
+                    If l_strText.Length > 0 Then
 
                         ' The caption now lives in the bitmap. Clearing the label text keeps the
                         ' label from painting the same text over it.
@@ -51,10 +51,10 @@ Partial Public Class RoomView
                             l_Label.Name = "LabelX2" Or _
                             l_Label.Name = "LabelX3" Or _
                             l_Label.Name = "LabelX4" Then
-                            g.DrawString(m_strToolType, l_Label.Font, lg_br_Blue, l_Label.Left, l_Label.Top)
+                            g.DrawString(l_strText, l_Label.Font, lg_br_Blue, l_Label.Left, l_Label.Top)
 
                         Else
-                            g.DrawString(m_strToolType, l_Label.Font, lg_br_Black, l_Label.Left, l_Label.Top)
+                            g.DrawString(l_strText, l_Label.Font, lg_br_Black, l_Label.Left, l_Label.Top)
                         End If
 
                     End If
@@ -710,12 +710,12 @@ err_:
         ' a trimmed room number.
         GroupRoomGetID = 0
         If main_ObjPart.m_blnShowTogetherFlag = True Then
-            If m_strRoomList.Items.Count > 0 Then
+            If m_lvwRoomList.Items.Count > 0 Then
 
-                intCount = m_strRoomList.Items.Count
+                intCount = m_lvwRoomList.Items.Count
                 For intIndex = 0 To intCount - 1
-                    If Trim(m_strRoomList.Items.Item(intIndex).Text) = p_strRoomNo Then
-                        GroupRoomGetID = main_ObjPart.StringToInt(m_strRoomList.Items.Item(intIndex).ImageKey)
+                    If Trim(m_lvwRoomList.Items.Item(intIndex).Text) = p_strRoomNo Then
+                        GroupRoomGetID = main_ObjPart.StringToInt(m_lvwRoomList.Items.Item(intIndex).ImageKey)
                         Exit For
                     End If
                 Next
@@ -728,7 +728,7 @@ err_:
     End Function
 
     ''' <summary>
-    ''' Rebuilds m_strRoomList from the first table of p_rds. Each item holds a room number as its
+    ''' Rebuilds m_lvwRoomList from the first table of p_rds. Each item holds a room number as its
     ''' text and its group number as the ImageKey. A room whose booking has only one qualifying row
     ''' is never added.
     ''' </summary>
@@ -748,7 +748,7 @@ err_:
 
         ' The list is cleared even when grouping is switched off or p_rds is empty, so stale
         ' groups never survive a refresh.
-        m_strRoomList.Clear()
+        m_lvwRoomList.Clear()
 
         If main_ObjPart.m_blnShowTogetherFlag = True Then
             If Not p_rds Is Nothing Then
@@ -788,9 +788,9 @@ err_:
                                     ' second row with the same booking arrives, so it is added one
                                     ' row late. The check against the last added room stops it
                                     ' being added again on the third and later rows.
-                                    If lg_strRoomNoLast <> lg_roomtemp Then m_strRoomList.Items.Add(lg_roomtemp, Trim(intGroupID.ToString))
+                                    If lg_strRoomNoLast <> lg_roomtemp Then m_lvwRoomList.Items.Add(lg_roomtemp, Trim(intGroupID.ToString))
 
-                                    m_strRoomList.Items.Add(lg_strRoomNo, Trim(intGroupID.ToString))
+                                    m_lvwRoomList.Items.Add(lg_strRoomNo, Trim(intGroupID.ToString))
                                     lg_strRoomNoLast = lg_strRoomNo
                                 Else
                                     ' The run is broken here, so the next matching pair adds its

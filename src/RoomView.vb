@@ -12,7 +12,7 @@ Partial Public Class RoomView
 
     ''' <summary>
     ''' The WithEvents fields below hold Nothing until they are assigned. Code that touches the
-    ''' tiles, labels or panels belongs after this call, not before it. The m_strRoomList
+    ''' tiles, labels or panels belongs after this call, not before it. The m_lvwRoomList
     ''' initializer is the exception, because field initializers run before this line.
     ''' </summary>
     Public Sub New()
@@ -104,12 +104,11 @@ Partial Public Class RoomView
     ''' The explicit False matches the Boolean default, so the field reads False until it is first
     ''' set.
     ''' </summary>
-    Private m_blnLaseClickIsRef As Boolean = False
+    Private m_blnLastClickIsRef As Boolean = False
     ''' <summary>
-    ''' Despite the str prefix, this holds a ListView. The instance is created as the RoomView is
-    ''' constructed, before InitializeComponent runs.
+    ''' The instance is created as the RoomView is constructed, before InitializeComponent runs.
     ''' </summary>
-    Private m_strRoomList As New ListView
+    Private m_lvwRoomList As New ListView
 
     ''' <summary>
     ''' RaiseEvent on any of these events does nothing when the hosting screen has attached no
@@ -124,7 +123,7 @@ Partial Public Class RoomView
     ''' This field starts as Nothing. Code reading it must allow for no ContextMenuStrip having been
     ''' set.
     ''' </summary>
-    Private propertyValue As System.Windows.Forms.ContextMenuStrip
+    Private m_mnuPopupMenu As System.Windows.Forms.ContextMenuStrip
 
     ''' <summary>
     ''' This is stored as a Long, but control heights are Integer. Assigning it to a Height needs a
