@@ -279,10 +279,6 @@ Public Module ConfigModule
 
 
     Public Function FindConfigFile(ByVal p_strFile As String) As Boolean
-        Dim blnReturn As Boolean
-
-        blnReturn = Config.FindConfigFileName(p_strFile)
-
-        FindConfigFile = blnReturn
+        Return Config.FindConfigFileName(p_strFile)
     End Function
 End Module

@@ -207,7 +207,7 @@ L0:
 
         Dim iWidth As Integer, fltY As Single
         Dim fltTagY As Single
-        Dim strText, tmpRoomText As String
+        Dim strText As String
         Dim txColor As Color = Color.Black
         Dim MyBitmap As New Bitmap(Me.Width, Me.Height)
 
@@ -333,9 +333,8 @@ L0:
 
             Dim intHei, i As Integer
             intHei = Me.Height - 22
-            Dim aint As Integer = Me.Width
-            If aint > intHei Then
-                intHei = aint
+            If Me.Width > intHei Then
+                intHei = Me.Width
             End If
             intHei = intHei * 2
             MyPen.Color = Color.DimGray
@@ -709,7 +708,7 @@ L0:
         Dim iWidth As Integer, fltY As Single
         Dim iTagY As Integer
         Dim fltTagY As Single
-        Dim strText, tmpRoomText As String
+        Dim strText As String
         Dim txColor As Color = Color.Black
         Dim MyBitmap As New Bitmap(Me.Width, Me.Height)
 
@@ -815,9 +814,8 @@ L0:
 
             Dim intHei, i As Integer
             intHei = Me.Height - iTagY
-            Dim aint As Integer = Me.Width
-            If aint > intHei Then
-                intHei = aint
+            If Me.Width > intHei Then
+                intHei = Me.Width
             End If
             intHei = intHei * 2
             MyPen.Color = Color.DimGray

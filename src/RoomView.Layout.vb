@@ -11,7 +11,6 @@ Partial Public Class RoomView
     ''' error clears and returns False, which can leave some tiles already moved.
     ''' </summary>
     Private Function RefreshRoomLocal() As Boolean
-        Dim intRealFirstRowIndex As Integer '记录实际第一层的层号
         Dim intFirstRowIndex As Integer '记录第一层的层号
         Dim i As Integer
         Dim intWidth As Integer
@@ -26,8 +25,6 @@ Partial Public Class RoomView
         On Error GoTo ErrorHandler
 
         Dim objRoomSuit As RoomSuit
-
-        Dim objReturnValue As Boolean = False
 
         ' Tiles 0 to m_intNowRoomCount - 1 are shown and tiles up to m_intSumRoomCount - 1 are
         ' hidden, so the panel must hold at least m_intSumRoomCount RoomSuit controls.
@@ -49,12 +46,11 @@ Partial Public Class RoomView
             Me.ViewPanel.Height = 100
 
             ' With no rooms, every tile is still hidden, but the result is False.
-            Return objReturnValue
+            Return False
         End If
 
         objRoomSuit = Me.ViewPanel.Controls(0)
-        intRealFirstRowIndex = objRoomSuit.m_intRowIndex
-        intFirstRowIndex = intRealFirstRowIndex
+        intFirstRowIndex = objRoomSuit.m_intRowIndex
 
         intWidth = main_ObjPart.m_intRoomSuitWidth + main_ObjPart.m_intRoomSuitColSpace
         intHeight = main_ObjPart.m_intRoomSuitHeight + main_ObjPart.m_intRoomSuitRowSpace
@@ -127,19 +123,16 @@ Partial Public Class RoomView
 
 ErrorHandler:
         Err.Clear()
-        Return objReturnValue
+        Return False
     End Function
 
     ''' <summary>
     ''' Wraps tiles to the control width and ignores floors.
     ''' </summary>
     Private Function RefreshRoomLocalAuto() As Boolean
-        Dim intRealFirstRowIndex As Integer '记录实际第一层的层号
-        Dim intFirstRowIndex As Integer '记录第一层的层号
         Dim i As Integer
         Dim intWidth As Integer
         Dim intHeight As Integer
-        Dim intRowIndex As Integer
         Dim intRowCount As Integer
         Dim intColCount As Integer
         Dim lngLeft As Int64
@@ -151,11 +144,9 @@ ErrorHandler:
 
         Dim objRoomSuit As RoomSuit
 
-        Dim objReturnValue As Boolean = False
-
         '检测当前自适应宽度是否低于最小自适应宽度
         If Me.Width < 200 Then
-            Return objReturnValue
+            Return False
         End If
 
         intRowCount = m_intNowRoomCount - 1
@@ -175,15 +166,11 @@ ErrorHandler:
             Me.ViewPanel.Width = 100
             Me.ViewPanel.Height = 100
 
-            Return objReturnValue
+            Return False
         End If
 
         '设置ViewPanel的宽度为User控件的宽度
         Me.ViewPanel.Width = Me.Width - Me.ViewPanel.Left
-
-        objRoomSuit = Me.ViewPanel.Controls(0)
-        intRealFirstRowIndex = objRoomSuit.m_intRowIndex
-        intFirstRowIndex = intRealFirstRowIndex
 
         intWidth = main_ObjPart.m_intRoomSuitWidth + main_ObjPart.m_intRoomSuitColSpace
         intHeight = main_ObjPart.m_intRoomSuitHeight + main_ObjPart.m_intRoomSuitRowSpace
@@ -222,8 +209,6 @@ ErrorHandler:
                 lngViewPanelWidth = (lngLeft + intWidth)
             End If
 
-            intFirstRowIndex = intRowIndex
-
             objRoomSuit.Left = lngLeft
             objRoomSuit.Top = lngTop
 
@@ -259,7 +244,7 @@ ErrorHandler:
         Return True
 ErrorHandler:
         Err.Clear()
-        Return objReturnValue
+        Return False
     End Function
 
 End Class

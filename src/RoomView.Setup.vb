@@ -204,9 +204,7 @@ ErrSetRoomView:
     End Function
 
     Public Function SetRoomStateColor(ByVal p_mds As DataSet) As Boolean
-        Dim l_blnErrFlag As Boolean
-        l_blnErrFlag = main_ObjPart.SetRoomViewStateColor(p_mds)
-        Return l_blnErrFlag
+        Return main_ObjPart.SetRoomViewStateColor(p_mds)
     End Function
 
 End Class

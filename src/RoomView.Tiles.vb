@@ -326,8 +326,6 @@ err_:
     Private Sub DisplayAllRoomFlag(ByVal p_strOrderNo As String)
         On Error GoTo err_
 
-        Dim intCount As Integer
-
         Dim intRow As Integer
         Dim l_suit As RoomSuit
 
@@ -387,8 +385,6 @@ err_:
     '======================================================================================================
     Private Function GetAllLinkRoomNos(ByVal p_strOrderNo As String) As String
         On Error GoTo err_
-
-        Dim intCount As Integer
 
         Dim intRow As Integer
         Dim l_suit As RoomSuit

@@ -122,7 +122,6 @@ errProc:
         Dim colorA, colorB As System.Drawing.Color
         Dim intRowCount, intRowIndex As Integer
 
-        Dim strTemp As String
         Dim strStateName As String
         Dim strColor As String
         Dim strColor2 As String
